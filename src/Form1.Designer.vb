@@ -70,6 +70,10 @@ Partial Class Form1
         Me.DataColumn24 = New System.Data.DataColumn()
         Me.DataColumn25 = New System.Data.DataColumn()
         Me.DataColumn26 = New System.Data.DataColumn()
+        Me.DataTable3 = New System.Data.DataTable()
+        Me.DataColumn27 = New System.Data.DataColumn()
+        Me.DataColumn28 = New System.Data.DataColumn()
+        Me.DataColumn29 = New System.Data.DataColumn()
         Me.Bar1 = New DevComponents.DotNetBar.Bar()
         Me.ButtonItem1 = New DevComponents.DotNetBar.ButtonItem()
         Me.ButtonItem2 = New DevComponents.DotNetBar.ButtonItem()
@@ -88,6 +92,7 @@ Partial Class Form1
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataTable2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataTable3, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Bar1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -247,7 +252,7 @@ Partial Class Form1
         'DataSet1
         '
         Me.DataSet1.DataSetName = "NewDataSet"
-        Me.DataSet1.Tables.AddRange(New System.Data.DataTable() {Me.DataTable1, Me.DataTable2})
+        Me.DataSet1.Tables.AddRange(New System.Data.DataTable() {Me.DataTable1, Me.DataTable2, Me.DataTable3})
         '
         'DataTable1
         '
@@ -408,6 +413,27 @@ Partial Class Form1
         '
         Me.DataColumn26.Caption = "LockState"
         Me.DataColumn26.ColumnName = "LockState"
+        '
+        'DataTable3
+        '
+        Me.DataTable3.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn27, Me.DataColumn28, Me.DataColumn29})
+        Me.DataTable3.TableName = "BDEWorkRegister"
+        '
+        'DataColumn27
+        '
+        Me.DataColumn27.Caption = "ActivityId"
+        Me.DataColumn27.ColumnName = "ActivityId"
+        '
+        'DataColumn28
+        '
+        Me.DataColumn28.Caption = "ActivityText"
+        Me.DataColumn28.ColumnName = "ActivityText"
+        '
+        'DataColumn29
+        '
+        Me.DataColumn29.Caption = "ActivityIndex"
+        Me.DataColumn29.ColumnName = "ActivityIndex"
+        Me.DataColumn29.DataType = GetType(Long)
         '
         'Bar1
         '
@@ -615,6 +641,7 @@ Partial Class Form1
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataTable2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataTable3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Bar1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)
@@ -661,6 +688,10 @@ Partial Class Form1
     Friend WithEvents DataColumn24 As System.Data.DataColumn
     Friend WithEvents DataColumn25 As System.Data.DataColumn
     Friend WithEvents DataColumn26 As System.Data.DataColumn
+    Friend WithEvents DataTable3 As System.Data.DataTable
+    Friend WithEvents DataColumn27 As System.Data.DataColumn
+    Friend WithEvents DataColumn28 As System.Data.DataColumn
+    Friend WithEvents DataColumn29 As System.Data.DataColumn
     Friend WithEvents DataColumn30 As System.Data.DataColumn
     Friend WithEvents DataColumn31 As System.Data.DataColumn
     Friend WithEvents Bar1 As DevComponents.DotNetBar.Bar
