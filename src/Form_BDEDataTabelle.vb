@@ -151,8 +151,8 @@ Public Class Form_BDEDataTabelle
             myconnection.Open()
             Dim myAdapter = New SqlDataAdapter 'Command füllt den Adapter
             Dim myCommand As SqlCommand = New SqlCommand("UPDATE " & Form1.SQLTabelleBDEData _
-            & " SET Typ = @Typ, PersId = @PersId, JobId = @JobId, MachNo = @MachNo, OrderNo = @OrderNo, ToDo = @ToDo, Value = @Value, Info = @Info" _
-            & " WHERE Datum = @Datum", myconnection) 'Syntax mit @Variable, einzulegende Werte
+            & " SET xType = @Typ, xPersId = @PersId, xJobId = @JobId, xMachNo = @MachNo, xOrderNo = @OrderNo, xToDo = @ToDo, xValue = @Value, xInfo = @Info" _
+            & " WHERE xDate = @Datum", myconnection) 'Syntax mit @Variable, einzulegende Werte
             'parameter add:
             myCommand.Parameters.AddWithValue("@Datum", adv1.Item("xDate"))
             myCommand.Parameters.AddWithValue("@Typ", adv1.Item("xType"))
@@ -194,7 +194,7 @@ Public Class Form_BDEDataTabelle
             ' The new row gets the current time as its date, which is the key that later updates
             ' and deletes match on.
             drv = BindingSourceBDEData.AddNew
-            drv.Item("Datum") = DateTime.Now
+            drv.Item("xDate") = DateTime.Now
 
             ' EndEdit commits the row to the table before the database insert. Only the date is
             ' inserted, and the other columns arrive through later cell edits.
@@ -207,8 +207,8 @@ Public Class Form_BDEDataTabelle
                 Using myconnection As New SqlConnection(Form1.SQLConnectionstringNeu)
                     myconnection.Open()
                     myAdapter = New SqlDataAdapter
-                    myCommand = New SqlCommand("INSERT INTO " & Form1.SQLTabelleBDEData & "(Datum)VALUES (@Datum)", myconnection)
-                    myCommand.Parameters.AddWithValue("@Datum", drv.Item("Datum")) 'datum
+                    myCommand = New SqlCommand("INSERT INTO " & Form1.SQLTabelleBDEData & "(xDate)VALUES (@Datum)", myconnection)
+                    myCommand.Parameters.AddWithValue("@Datum", drv.Item("xDate")) 'datum
                     myCommand.ExecuteNonQuery()
                 End Using 'bei using wird automatisch connection.close() aufgerufen, auch bei fehler!!!
             End If
