@@ -109,8 +109,9 @@ Public Class FormLogin
             If oView.CheckBox1.Checked Then
 
                 If ListBox1.Items.Count > 0 Then
-                    Dim strArray(ListBox1.Items.Count) As String
+                    Dim strArray(ListBox1.Items.Count - 1) As String
                     ListBox1.Items.CopyTo(strArray, 0)
+                    File.WriteAllLines(Form1.gbConnectionFileName, strArray)
 
                     MessageBox.Show("SQL Connection File gespeichert", "")
                 End If
