@@ -25,7 +25,14 @@ Public Class Form_ChangeINI
         ' Only the selected text is shown, so with nothing selected the message body is empty.
         result = MessageBox.Show(TextBox1.SelectedText, "SQL Verbindung prüfen?", MessageBoxButtons.YesNo)
         If result = Windows.Forms.DialogResult.Yes Then
-
+            Try
+                Using con As New SqlClient.SqlConnection(TextBox1.SelectedText)
+                    con.Open()
+                End Using
+                MessageBox.Show("SQL Verbindung OK", "SQL Verbindung prüfen", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "SQL Verbindung prüfen", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         End If
     End Sub
 
