@@ -1,0 +1,204 @@
+' Stand-in for the DevComponents DotNetBar controls: the simple controls, each built on the matching
+' Windows Forms control (ButtonX, LabelX, TextBoxX, CheckBoxX, ComboBoxEx, DataGridViewX, GroupPanel,
+' SwitchButton).
+
+Namespace DevComponents.DotNetBar
+
+    Public Class ButtonX
+        Inherits Button
+
+        Public Property ColorTable As eButtonColor
+        Public Property Style As eDotNetBarStyle
+
+        Public Property TextColor As Color
+            Get
+                Return ForeColor
+            End Get
+            Set(value As Color)
+                ForeColor = value
+            End Set
+        End Property
+    End Class
+
+    Public Class LabelX
+        Inherits Label
+
+        Public Sub New()
+            TextAlign = ContentAlignment.MiddleLeft
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle
+    End Class
+
+End Namespace
+
+Namespace DevComponents.DotNetBar.Controls
+
+    ''' <summary>A TextBox; ButtonCustom.Visible shows a small button at its right end that raises ButtonCustomClick.</summary>
+    Public Class TextBoxX
+        Inherits TextBox
+
+        Private ReadOnly _button As New InputButton("...")
+
+        Public Event ButtonCustomClick As EventHandler
+
+        Public Sub New()
+            AddHandler _button.Click, Sub(s, e) PerformButtonCustomClick()
+            Controls.Add(_button)
+            ButtonCustom.Changed = Sub()
+                                       _button.Visible = ButtonCustom.Visible
+                                       _button.Image = ButtonCustom.Image
+                                       _button.Invalidate()
+                                   End Sub
+        End Sub
+
+        Public ReadOnly Property Border As New ElementStyle
+        Public ReadOnly Property ButtonCustom As New InputButtonSettings
+        Public Property FocusHighlightEnabled As Boolean
+        Public Property WatermarkText As String = ""
+
+        ''' <summary>Clicks the custom button (when the box is enabled).</summary>
+        Public Sub PerformButtonCustomClick()
+            If Enabled Then RaiseEvent ButtonCustomClick(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    ''' <summary>A CheckBox. CheckValue is only stored.</summary>
+    Public Class CheckBoxX
+        Inherits CheckBox
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle
+        Public Property Style As eDotNetBarStyle
+        Public Property CheckValue As Object
+    End Class
+
+    ''' <summary>A ComboBox; the owner-draw mode set by the designer is ignored (items draw normally).</summary>
+    Public Class ComboBoxEx
+        Inherits ComboBox
+
+        Public Property Style As eDotNetBarStyle
+        Public Shadows Property DrawMode As DrawMode
+    End Class
+
+    Public Class DataGridViewX
+        Inherits DataGridView
+    End Class
+
+    ''' <summary>A Panel with a caption (Text) drawn at the top; child controls are placed below the caption.</summary>
+    Public Class GroupPanel
+        Inherits Panel
+
+        Private _shifted As Boolean
+
+        Public Sub New()
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
+            BackColor = SystemColors.Control
+        End Sub
+
+        Public Property CanvasColor As Color
+        Public Property ColorSchemeStyle As eDotNetBarStyle
+        Public Property DisabledBackColor As Color
+        Public ReadOnly Property Style As New ElementStyle
+        Public ReadOnly Property StyleMouseDown As New ElementStyle
+        Public ReadOnly Property StyleMouseOver As New ElementStyle
+
+        Private ReadOnly Property CaptionHeight As Integer
+            Get
+                Return Font.Height + 6
+            End Get
+        End Property
+
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            If _shifted Then Return
+            _shifted = True
+            For Each c As Control In Controls
+                If c.Dock = DockStyle.None Then c.Top += CaptionHeight
+            Next
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim caption As New Rectangle(0, 0, Width, CaptionHeight)
+            Using b As New SolidBrush(SystemColors.ControlLight)
+                e.Graphics.FillRectangle(b, caption)
+            End Using
+            Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or
+                If(Style.TextAlignment = eStyleTextAlignment.Center, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left)
+            TextRenderer.DrawText(e.Graphics, Text, Font, caption, ForeColor, flags)
+            Using p As New Pen(SystemColors.ControlDark)
+                e.Graphics.DrawRectangle(p, 0, 0, Width - 1, Height - 1)
+                e.Graphics.DrawLine(p, 0, CaptionHeight, Width, CaptionHeight)
+            End Using
+        End Sub
+    End Class
+
+    ''' <summary>An on/off switch (a CheckBox shown as a button). Value is the state; ValueChanged is
+    ''' raised when it changes (by a click or in code). The text is OnText or OffText.</summary>
+    Public Class SwitchButton
+        Inherits CheckBox
+
+        Private _onText As String = "ON", _offText As String = "OFF"
+
+        Public Event ValueChanged As EventHandler
+
+        Public Sub New()
+            Appearance = Appearance.Button
+            TextAlign = ContentAlignment.MiddleCenter
+            UpdateText()
+        End Sub
+
+        Public ReadOnly Property BackgroundStyle As New ElementStyle
+        Public Property Style As eDotNetBarStyle
+
+        Public Property Value As Boolean
+            Get
+                Return Checked
+            End Get
+            Set(value As Boolean)
+                Checked = value
+            End Set
+        End Property
+
+        Public Property OnText As String
+            Get
+                Return _onText
+            End Get
+            Set(value As String)
+                _onText = value
+                UpdateText()
+            End Set
+        End Property
+
+        Public Property OffText As String
+            Get
+                Return _offText
+            End Get
+            Set(value As String)
+                _offText = value
+                UpdateText()
+            End Set
+        End Property
+
+        ''' <summary>Clicks the switch as a user would (toggles Value; nothing when disabled).</summary>
+        Public Sub PerformClick()
+            If Enabled Then OnClick(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            UpdateText()
+            RaiseEvent ValueChanged(Me, e)
+        End Sub
+
+        Private Sub UpdateText()
+            Text = If(Checked, _onText, _offText)
+        End Sub
+    End Class
+
+End Namespace
