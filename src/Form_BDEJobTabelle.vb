@@ -123,7 +123,7 @@ Public Class Form_BDEJobTabelle
             LayoutControlOnOff(Me.DataGridViewX1, "Date1", myForm2_Details.Label2, myForm2_Details.TextBoxX_Date1)
             LayoutControlOnOff(Me.DataGridViewX1, "OrderNo", myForm2_Details.Label3, myForm2_Details.TextBoxX_OrderNo)
             LayoutControlOnOff(Me.DataGridViewX1, "CustNo", myForm2_Details.Label4, myForm2_Details.TextBoxX_CustNo)
-            LayoutControlOnOff(Me.DataGridViewX1, "Todo", myForm2_Details.Label5, myForm2_Details.ComboBoxEx_ToDo)
+            LayoutControlOnOff(Me.DataGridViewX1, "ToDo", myForm2_Details.Label5, myForm2_Details.ComboBoxEx_ToDo)
             LayoutControlOnOff(Me.DataGridViewX1, "Val1", myForm2_Details.Label6, myForm2_Details.TextBoxX_Val1)
             LayoutControlOnOff(Me.DataGridViewX1, "Unit1", myForm2_Details.Label7, myForm2_Details.TextBoxX_Unit)
             LayoutControlOnOff(Me.DataGridViewX1, "ToDoText", myForm2_Details.Label8, myForm2_Details.TextBoxX_ToDoText)
@@ -361,7 +361,7 @@ Public Class Form_BDEJobTabelle
                 For i As Integer = 0 To CType(oneRowAdv.Row.ItemArray.Length, Integer) - 1
                     'Wert in Spalte
                     'ParsevalueDRV(DataRowView, Feldname)
-                    myString = myString & ParseValueDRV(oneRowAdv, CType(i, String)) & CType(myTrenner, String)
+                    myString = myString & ParseValueDRV(oneRowAdv, oneRowAdv.Row.Table.Columns(i).ColumnName) & CType(myTrenner, String)
                 Next
                 'letzten Delemeter Trennzeichen entfernen
                 myString = myString.TrimEnd(myTrenner)

@@ -142,7 +142,7 @@ Public Class Form_BDEWorkRegisterTabelle
                 ' Columns follow the table order ActivityId, ActivityText, ActivityIndex, not the
                 ' grid order, and rows follow the binding source.
                 For i As Integer = 0 To Datenzeile.Row.ItemArray.Length - 1
-                    txt &= ParseValueDRV(Datenzeile, CStr(i)) & c
+                    txt &= ParseValueDRV(Datenzeile, Datenzeile.Row.Table.Columns(i).ColumnName) & c
                 Next
                 txt = txt.TrimEnd(c)
                 myStreamWriter.WriteLine(txt)

@@ -50,6 +50,18 @@ Namespace DevComponents.DotNetBar.Controls
                                        _button.Image = ButtonCustom.Image
                                        _button.Invalidate()
                                    End Sub
+            AddHandler DataBindings.CollectionChanged, AddressOf BindingsChanged
+        End Sub
+
+        ' Text bindings: an empty box is written back as DBNull to a column that is not text; Mono's
+        ' binding refuses "" there on every validation, which would keep the form from closing.
+        Private Sub BindingsChanged(sender As Object, e As CollectionChangeEventArgs)
+            Dim b = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseBinding
+        End Sub
+
+        Private Sub ParseBinding(sender As Object, e As ConvertEventArgs)
+            If e.DesiredType IsNot GetType(String) AndAlso String.IsNullOrEmpty(TryCast(e.Value, String)) Then e.Value = DBNull.Value
         End Sub
 
         Public ReadOnly Property Border As New ElementStyle
