@@ -94,6 +94,24 @@ Namespace DevComponents.DotNetBar.Controls
 
     Public Class DataGridViewX
         Inherits DataGridView
+
+        Private _source As BindingSource
+
+        ' Mono's grid moves back to its first row when a row is added to its BindingSource, so the
+        ' source's current row would no longer be the added one: the added row is made current again.
+        Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
+            MyBase.OnDataSourceChanged(e)
+            If _source IsNot Nothing Then RemoveHandler _source.ListChanged, AddressOf SourceListChanged
+            _source = TryCast(DataSource, BindingSource)
+            If _source IsNot Nothing Then AddHandler _source.ListChanged, AddressOf SourceListChanged
+        End Sub
+
+        Private Sub SourceListChanged(sender As Object, e As ListChangedEventArgs)
+            If e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex >= Rows.Count OrElse ColumnCount = 0 Then Return
+            Dim column = Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If column IsNot Nothing Then CurrentCell = Rows(e.NewIndex).Cells(column.Index)
+            _source.Position = e.NewIndex
+        End Sub
     End Class
 
     ''' <summary>A Panel with a caption (Text) drawn at the top; child controls are placed below the caption.</summary>
