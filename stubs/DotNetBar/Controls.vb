@@ -112,6 +112,66 @@ Namespace DevComponents.DotNetBar.Controls
             If column IsNot Nothing Then CurrentCell = Rows(e.NewIndex).Cells(column.Index)
             _source.Position = e.NewIndex
         End Sub
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New BoundRowCollection(Me)
+        End Function
+
+        ' Mono's grid raises no RowHeaderMouseDoubleClick: a double click on a row header raises it here.
+        Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
+            MyBase.OnMouseDoubleClick(e)
+            Dim hit = HitTest(e.X, e.Y)
+            If hit.Type = DataGridViewHitTestType.RowHeader AndAlso hit.RowIndex >= 0 Then
+                OnRowHeaderMouseDoubleClick(New DataGridViewCellMouseEventArgs(-1, hit.RowIndex, e.X - hit.ColumnX, e.Y - hit.RowY, e))
+            End If
+        End Sub
+
+        ' Mono's grid selects a row whose header is clicked but leaves the current row where it was:
+        ' the clicked row is made current, as on .NET, and the selection is kept.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Dim hit = HitTest(e.X, e.Y)
+            If hit.Type <> DataGridViewHitTestType.RowHeader OrElse hit.RowIndex < 0 OrElse CurrentCell Is Nothing OrElse CurrentCellAddress.Y = hit.RowIndex Then Return
+            Dim selected As New List(Of DataGridViewRow)
+            For Each row As DataGridViewRow In SelectedRows
+                selected.Add(row)
+            Next
+            CurrentCell = Rows(hit.RowIndex).Cells(CurrentCellAddress.X)
+            For Each row In selected
+                row.Selected = True
+            Next
+        End Sub
+
+        ''' <summary>The grid's rows. Removing a bound row removes its item from the data source, as on
+        ''' .NET (Mono's grid would only drop its own row and leave the data as it was); the grid then
+        ''' drops the row when the source tells it.</summary>
+        Private Class BoundRowCollection
+            Inherits DataGridViewRowCollection
+
+            Private ReadOnly _grid As DataGridView
+
+            Public Sub New(grid As DataGridView)
+                MyBase.New(grid)
+                _grid = grid
+            End Sub
+
+            Public Overrides Sub Remove(dataGridViewRow As DataGridViewRow)
+                If Not RemoveBoundItem(dataGridViewRow) Then MyBase.Remove(dataGridViewRow)
+            End Sub
+
+            Public Overrides Sub RemoveAt(index As Integer)
+                If Not RemoveBoundItem(Me(index)) Then MyBase.RemoveAt(index)
+            End Sub
+
+            Private Function RemoveBoundItem(row As DataGridViewRow) As Boolean
+                If _grid.DataSource Is Nothing OrElse row.DataBoundItem Is Nothing Then Return False
+                Dim list = CType(_grid.BindingContext(_grid.DataSource, _grid.DataMember), CurrencyManager).List
+                Dim index = list.IndexOf(row.DataBoundItem)
+                If index < 0 Then Return False
+                list.RemoveAt(index)
+                Return True
+            End Function
+        End Class
     End Class
 
     ''' <summary>A Panel with a caption (Text) drawn at the top; child controls are placed below the caption.</summary>

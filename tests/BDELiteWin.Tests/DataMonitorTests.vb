@@ -24,7 +24,7 @@ Public Class DataMonitorTests
 
     <Fact>
     Public Sub J7_DemoMonitor_ShowsSampleAndSavesItOnClose()
-        Dim shown As String = "", rows As Integer, modeWhileOpen As Integer, sample As String = ""
+        Dim shown As String = "", rows As Integer, modeWhileOpen As Integer, sample As String = "", left As Integer
         UI.Run(Sub()
                    Dim folder = Program.UseSampleCopies()
                    sample = Path.Combine(folder, "BDE_DataSample.xml")
@@ -34,6 +34,11 @@ Public Class DataMonitorTests
                                                          rows = f.DataGridViewX1.Rows.Count
                                                          modeWhileOpen = Form1.OpenMode
                                                          Program.EditCell(f.DataGridViewX1, 0, "xInfo", "geprüft")
+                                                         f.DataGridViewX1.ClearSelection()
+                                                         f.DataGridViewX1.Rows.Cast(Of DataGridViewRow).First(Function(r) Equals(r.Cells("xTyp").Value, "Rüsten")).Selected = True
+                                                         UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
+                                                         f.BindingNavigatorDeleteItem1.PerformClick()
+                                                         left = Form1.DataSet1.Tables("BDEData").Select().Length
                                                          UI.AnswerMessage("Daten beim Beenden speichern?", DialogResult.Yes)
                                                          f.ButtonItem1.PerformClick()
                                                      End Sub)
@@ -43,7 +48,11 @@ Public Class DataMonitorTests
         Assert.Contains(Path.GetDirectoryName(sample), shown)
         Assert.Equal(5, rows)
         Assert.Equal(Form1.OpenXml, modeWhileOpen)
-        Assert.Contains("<xInfo>geprüft</xInfo>", File.ReadAllText(sample, Text.Encoding.GetEncoding(1252)))
+        Assert.Equal(4, left)
+        Dim saved = File.ReadAllText(sample, Text.Encoding.GetEncoding(1252))
+        Assert.Contains("<xInfo>geprüft</xInfo>", saved)
+        Assert.DoesNotContain("Rüsten", saved)
+        Assert.Contains("2026-12-04", saved)
     End Sub
 
     <Fact>
@@ -70,7 +79,7 @@ Public Class DataMonitorTests
 
     <Fact>
     Public Sub J7a_SqlRows_AddEditAndDeleteReachTheServer()
-        Dim added As Date, before As Date
+        Dim added As Date, before As Date, left As Integer
         UI.Run(Sub()
                    Sql.Execute("DELETE FROM BDEData")
                    Sql.Execute("INSERT INTO BDEData (xDate, xType) VALUES (@p0, @p1)", #12/1/2026 8:00:00 AM#, "Gut")
@@ -85,11 +94,13 @@ Public Class DataMonitorTests
                                                          f.DataGridViewX1.Rows(0).Selected = True
                                                          UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
                                                          f.BindingNavigatorDeleteItem1.PerformClick()
+                                                         left = Form1.DataSet1.Tables("BDEData").Select().Length
                                                          f.Close()
                                                      End Sub)
                    Form1.MetroTileItem10.PerformClick()
                End Sub)
         Assert.InRange(added, before, DateTime.Now)
+        Assert.Equal(1, left)
         Dim server = Sql.Query("SELECT xDate, xType FROM BDEData")
         Assert.Equal(1, server.Rows.Count)
         Assert.Equal(added, CDate(server.Rows(0)("xDate")), TimeSpan.FromMilliseconds(4))

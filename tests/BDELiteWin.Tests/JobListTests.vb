@@ -25,7 +25,7 @@ Public Class JobListTests
 
     <Fact>
     Public Sub J10_SqlJobList_AddChecksTheIdEditsDeletesAndReadsAgain()
-        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer
+        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer, left As New List(Of Long)
         UI.Run(Sub()
                    SeedJob()
                    Program.StartSql()
@@ -47,6 +47,7 @@ Public Class JobListTests
                                    f.DataGridViewX1.Rows(0).Selected = True
                                    UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
                                    Program.PrivateControl(Of ButtonItem)(f, "BindingNavigatorDeleteItem").PerformClick()
+                                   left.AddRange(Form1.DataSet1.Tables("BDEJobList").Select().Select(Function(r) CLng(r("JobId"))))
                                    Sql.Execute("INSERT INTO BDEJobList (JobId) VALUES (@p0)", 7001L)
                                    Program.PrivateControl(Of ButtonItem)(f, "ButtonItem8").PerformClick()
                                    reread = f.DataGridViewX1.Rows.Count
@@ -55,6 +56,7 @@ Public Class JobListTests
         Assert.Equal({"Produktionsauftrag", "A-6001"}, {afterDetails("Typ"), afterDetails("OrderNo")})
         Assert.Equal("K-9", afterEdit("CustNo"))
         Assert.Null(ServerJob(5001))
+        Assert.Equal({6001L}, left)
         Assert.Equal(2, reread)
     End Sub
 
@@ -129,6 +131,7 @@ Public Class JobListTests
     Public Sub J10a_Details_EmptyDate1AndClearedDatePlanBecomeEmpty()
         UI.Run(Sub()
                    SeedJob()
+                   Sql.Execute("INSERT INTO BDEJobList (JobId, Date1, DatePlan) VALUES (@p0, @p1, @p2)", 5002L, #12/2/2026#, #12/6/2026#)
                    Program.StartSql()
                    OpenJobList(Sub(f)
                                    UI.Answer(Of Form_BDEJobDetails)(Sub(d)
@@ -137,12 +140,13 @@ Public Class JobListTests
                                                                         d.DateTimeInput_DatePlan.PerformButtonClearClick()
                                                                         d.Close()
                                                                     End Sub)
-                                   Program.DoubleClickRowHeader(f.DataGridViewX1, 0)
+                                   Program.DoubleClickRowHeader(f.DataGridViewX1, 1)
                                End Sub)
                End Sub)
-        Dim job = ServerJob(5001)
+        Dim job = ServerJob(5002)
         Assert.True(IsDBNull(job("Date1")))
         Assert.True(IsDBNull(job("DatePlan")))
+        Assert.Equal(#12/1/2026#, CDate(ServerJob(5001)("Date1")))
     End Sub
 
     <Fact>

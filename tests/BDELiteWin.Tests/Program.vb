@@ -55,10 +55,15 @@ Public Module Program
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), T)
     End Function
 
-    ''' <summary>A double click on a grid's row header.</summary>
+    ''' <summary>A double click on a grid's row header, as the grid gets it from the mouse.</summary>
     Public Sub DoubleClickRowHeader(grid As DataGridView, row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(0)
-        GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellMouseEventArgs(-1, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))})
+        Dim header = grid.GetCellDisplayRectangle(-1, row, False)
+        For Each clicks In {1, 2}
+            Dim e As New MouseEventArgs(MouseButtons.Left, clicks, header.X + header.Width \ 2, header.Y + header.Height \ 2, 0)
+            For Each name In If(clicks = 1, {"OnMouseDown", "OnMouseUp"}, {"OnMouseDown", "OnMouseDoubleClick", "OnMouseUp"})
+                GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {e})
+            Next
+        Next
     End Sub
 
     ''' <summary>A double click on a control, which Windows Forms offers no public call for.</summary>

@@ -32,7 +32,7 @@ Public Class WorkRegisterTests
 
     <Fact>
     Public Sub J8_SqlRegister_AddEditDeleteAndReadAgain()
-        Dim reread As Integer
+        Dim reread As Integer, left As New List(Of Long)
         UI.Run(Sub()
                    SeedActivities()
                    Program.StartSql()
@@ -43,6 +43,7 @@ Public Class WorkRegisterTests
                                                                  f.DataGridViewX1.Rows(0).Selected = True
                                                                  UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
                                                                  f.BindingNavigatorDeleteItem.PerformClick()
+                                                                 left.AddRange(f.BindingSourceActivity.Cast(Of DataRowView).Select(Function(r) CLng(r("ActivityIndex"))))
                                                                  Sql.Execute("INSERT INTO BDEWorkRegister (ActivityId, ActivityText, ActivityIndex) VALUES (@p0, @p1, @p2)", "50", "Lackieren", 9L)
                                                                  f.ButtonItem4.PerformClick()
                                                                  reread = f.DataGridViewX1.Rows.Count
@@ -52,6 +53,7 @@ Public Class WorkRegisterTests
                End Sub)
         Dim server = Sql.Query("SELECT ActivityIndex, ActivityText FROM BDEWorkRegister ORDER BY ActivityIndex")
         Assert.Equal({2L, 3L, 9L}, server.Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
+        Assert.Equal({2L, 3L}, left)
         Assert.Equal("Entgraten", server.Rows(1)(1))
         Assert.Equal(3, reread)
     End Sub
