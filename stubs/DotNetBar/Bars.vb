@@ -53,7 +53,7 @@ End Namespace
 
 Namespace DevComponents.DotNetBar.Controls
 
-    ''' <summary>A Bar that moves a BindingSource with its Move...Button items and shows the
+    ''' <summary>A Bar that moves a BindingSource with its Move...Button items (shown as |&lt; &lt; &gt; &gt;|) and shows the
     ''' position (PositionTextBox) and the count (CountLabel). Add/delete buttons are left to the form.</summary>
     Public Class BindingNavigatorEx
         Inherits Bar
@@ -101,7 +101,7 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _first
             End Get
             Set(value As ButtonItem)
-                Rewire(_first, value, AddressOf MoveFirst)
+                Rewire(_first, value, AddressOf MoveFirst, "|<")
             End Set
         End Property
 
@@ -110,7 +110,7 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _previous
             End Get
             Set(value As ButtonItem)
-                Rewire(_previous, value, AddressOf MovePrevious)
+                Rewire(_previous, value, AddressOf MovePrevious, "<")
             End Set
         End Property
 
@@ -119,7 +119,7 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _next
             End Get
             Set(value As ButtonItem)
-                Rewire(_next, value, AddressOf MoveNext)
+                Rewire(_next, value, AddressOf MoveNext, ">")
             End Set
         End Property
 
@@ -128,7 +128,7 @@ Namespace DevComponents.DotNetBar.Controls
                 Return _last
             End Get
             Set(value As ButtonItem)
-                Rewire(_last, value, AddressOf MoveLast)
+                Rewire(_last, value, AddressOf MoveLast, ">|")
             End Set
         End Property
 
@@ -166,10 +166,17 @@ Namespace DevComponents.DotNetBar.Controls
             End Set
         End Property
 
-        Private Sub Rewire(ByRef field As ButtonItem, value As ButtonItem, handler As EventHandler)
-            If field IsNot Nothing Then RemoveHandler field.Click, handler
+        ''' <summary>Hooks a move button to its move; the button shows the short text.</summary>
+        Private Sub Rewire(ByRef field As ButtonItem, value As ButtonItem, handler As EventHandler, shortText As String)
+            If field IsNot Nothing Then
+                RemoveHandler field.Click, handler
+                field.NavigatorText = Nothing
+            End If
             field = value
-            If field IsNot Nothing Then AddHandler field.Click, handler
+            If field IsNot Nothing Then
+                AddHandler field.Click, handler
+                field.NavigatorText = shortText
+            End If
             RefreshState()
         End Sub
 

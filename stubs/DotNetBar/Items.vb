@@ -229,7 +229,7 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
-        ''' <summary>Accepted; the stand-in always shows image and text.</summary>
+        ''' <summary>ImageAndText shows both; Default shows one of them, here the text (the images are blank placeholders).</summary>
         Public Property ButtonStyle As eButtonStyle
 
         ''' <summary>Opens (True) or closes (False) the drop-down menu of the sub items.
@@ -272,9 +272,25 @@ Namespace DevComponents.DotNetBar
             Return v
         End Function
 
+        Private _navigatorText As String
+
+        ''' <summary>Set by a BindingNavigatorEx on its move buttons: a short text (such as "|&lt;") shown
+        ''' instead of the text, which becomes the tool tip.</summary>
+        Friend Property NavigatorText As String
+            Get
+                Return _navigatorText
+            End Get
+            Set(value As String)
+                _navigatorText = value
+                NotifyChanged(False)
+            End Set
+        End Property
+
         Friend Overrides Sub UpdateView(v As ToolStripItem)
             MyBase.UpdateView(v)
             v.Image = Image
+            v.DisplayStyle = If(ButtonStyle = eButtonStyle.ImageAndText, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Text)
+            If NavigatorText IsNot Nothing Then v.Text = NavigatorText : v.ToolTipText = Text
             If TypeOf v Is ToolStripButton Then DirectCast(v, ToolStripButton).Checked = Checked
             If TypeOf v Is ToolStripMenuItem Then DirectCast(v, ToolStripMenuItem).Checked = Checked
             If TypeOf v Is ToolStripDropDownButton Then DirectCast(v, ToolStripDropDownButton).ShowDropDownArrow = ShowSubItems

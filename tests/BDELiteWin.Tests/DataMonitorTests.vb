@@ -79,7 +79,7 @@ Public Class DataMonitorTests
 
     <Fact>
     Public Sub J7a_SqlRows_AddEditAndDeleteReachTheServer()
-        Dim added As Date, before As Date, left As Integer
+        Dim added As Date, before As Date, left As Integer, overflow As New List(Of String)
         UI.Run(Sub()
                    Sql.Execute("DELETE FROM BDEData")
                    Sql.Execute("INSERT INTO BDEData (xDate, xType) VALUES (@p0, @p1)", #12/1/2026 8:00:00 AM#, "Gut")
@@ -95,12 +95,14 @@ Public Class DataMonitorTests
                                                          UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
                                                          f.BindingNavigatorDeleteItem1.PerformClick()
                                                          left = Form1.DataSet1.Tables("BDEData").Select().Length
+                                                         overflow.AddRange(DirectCast(f.BindingNavigatorEx1, ToolStrip).Items.Cast(Of ToolStripItem).Where(Function(i) i.Placement <> ToolStripItemPlacement.Main).Select(Function(i) i.Text))
                                                          f.Close()
                                                      End Sub)
                    Form1.MetroTileItem10.PerformClick()
                End Sub)
         Assert.InRange(added, before, DateTime.Now)
         Assert.Equal(1, left)
+        Assert.Empty(overflow)
         Dim server = Sql.Query("SELECT xDate, xType FROM BDEData")
         Assert.Equal(1, server.Rows.Count)
         Assert.Equal(added, CDate(server.Rows(0)("xDate")), TimeSpan.FromMilliseconds(4))
