@@ -148,11 +148,8 @@ Namespace DevComponents.DotNetBar.Controls
         Private Class BoundRowCollection
             Inherits DataGridViewRowCollection
 
-            Private ReadOnly _grid As DataGridView
-
             Public Sub New(grid As DataGridView)
                 MyBase.New(grid)
-                _grid = grid
             End Sub
 
             Public Overrides Sub Remove(dataGridViewRow As DataGridViewRow)
@@ -164,8 +161,8 @@ Namespace DevComponents.DotNetBar.Controls
             End Sub
 
             Private Function RemoveBoundItem(row As DataGridViewRow) As Boolean
-                If _grid.DataSource Is Nothing OrElse row.DataBoundItem Is Nothing Then Return False
-                Dim list = CType(_grid.BindingContext(_grid.DataSource, _grid.DataMember), CurrencyManager).List
+                If DataGridView.DataSource Is Nothing OrElse row.DataBoundItem Is Nothing Then Return False
+                Dim list = CType(DataGridView.BindingContext(DataGridView.DataSource, DataGridView.DataMember), CurrencyManager).List
                 Dim index = list.IndexOf(row.DataBoundItem)
                 If index < 0 Then Return False
                 list.RemoveAt(index)
