@@ -99,6 +99,8 @@ Namespace DevComponents.DotNetBar.Controls
 
         ' Mono's grid moves back to its first row when a row is added to its BindingSource, so the
         ' source's current row would no longer be the added one: the added row is made current again.
+        ' It also adds a row for each ItemAdded, and a DataRowView's AddNew and EndEdit raise one each:
+        ' the surplus rows, which have no data item, are dropped.
         Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
             MyBase.OnDataSourceChanged(e)
             If _source IsNot Nothing Then RemoveHandler _source.ListChanged, AddressOf SourceListChanged
@@ -107,7 +109,11 @@ Namespace DevComponents.DotNetBar.Controls
         End Sub
 
         Private Sub SourceListChanged(sender As Object, e As ListChangedEventArgs)
-            If e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex >= Rows.Count OrElse ColumnCount = 0 Then Return
+            If e.ListChangedType <> ListChangedType.ItemAdded Then Return
+            For i = Rows.Count - 1 To If(AllowUserToAddRows, Rows.Count, _source.Count) Step -1
+                If Rows(i).DataBoundItem Is Nothing Then Rows.RemoveAt(i)
+            Next
+            If e.NewIndex >= Rows.Count OrElse ColumnCount = 0 Then Return
             Dim column = Columns.GetFirstColumn(DataGridViewElementStates.Visible)
             If column IsNot Nothing Then CurrentCell = Rows(e.NewIndex).Cells(column.Index)
             _source.Position = e.NewIndex

@@ -79,7 +79,7 @@ Public Class DataMonitorTests
 
     <Fact>
     Public Sub J7a_SqlRows_AddEditAndDeleteReachTheServer()
-        Dim added As Date, before As Date, left As Integer, overflow As New List(Of String)
+        Dim added As Date, before As Date, left As Integer, overflow As New List(Of String), gridRows As Integer
         UI.Run(Sub()
                    Sql.Execute("DELETE FROM BDEData")
                    Sql.Execute("INSERT INTO BDEData (xDate, xType) VALUES (@p0, @p1)", #12/1/2026 8:00:00 AM#, "Gut")
@@ -88,6 +88,7 @@ Public Class DataMonitorTests
                                                          before = DateTime.Now
                                                          f.BindingNavigatorAddNewItem1.PerformClick()
                                                          added = CDate(Form1.DataSet1.Tables("BDEData").Rows(1)("xDate"))
+                                                         gridRows = f.DataGridViewX1.Rows.Count
                                                          Dim shown = f.DataGridViewX1.Rows.Cast(Of DataGridViewRow).First(Function(r) Equals(r.Cells("xDatum").Value, added)).Index
                                                          Program.EditCell(f.DataGridViewX1, shown, "xTyp", "Ausschuss")
                                                          f.DataGridViewX1.ClearSelection()
@@ -101,7 +102,7 @@ Public Class DataMonitorTests
                    Form1.MetroTileItem10.PerformClick()
                End Sub)
         Assert.InRange(added, before, DateTime.Now)
-        Assert.Equal(1, left)
+        Assert.Equal({2, 1}, {gridRows, left})
         Assert.Empty(overflow)
         Dim server = Sql.Query("SELECT xDate, xType FROM BDEData")
         Assert.Equal(1, server.Rows.Count)

@@ -25,7 +25,7 @@ Public Class JobListTests
 
     <Fact>
     Public Sub J10_SqlJobList_AddChecksTheIdEditsDeletesAndReadsAgain()
-        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer, left As New List(Of Long)
+        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer, left As New List(Of Long), shown As Integer
         UI.Run(Sub()
                    SeedJob()
                    Program.StartSql()
@@ -41,6 +41,7 @@ Public Class JobListTests
                                                                     End Sub)
                                    Program.PrivateControl(Of ButtonItem)(f, "BindingNavigatorAddNewItem").PerformClick()
                                    afterDetails = ServerJob(6001)
+                                   shown = f.DataGridViewX1.Rows.Count
                                    Program.EditCell(f.DataGridViewX1, 1, "CustNo", "K-9")
                                    afterEdit = ServerJob(6001)
                                    f.DataGridViewX1.ClearSelection()
@@ -57,6 +58,7 @@ Public Class JobListTests
         Assert.Equal("K-9", afterEdit("CustNo"))
         Assert.Null(ServerJob(5001))
         Assert.Equal({6001L}, left)
+        Assert.Equal(2, shown)
         Assert.Equal(2, reread)
     End Sub
 

@@ -32,12 +32,14 @@ Public Class WorkRegisterTests
 
     <Fact>
     Public Sub J8_SqlRegister_AddEditDeleteAndReadAgain()
-        Dim reread As Integer, left As New List(Of Long)
+        Dim reread As Integer, left As New List(Of Long), shown As Integer
         UI.Run(Sub()
                    SeedActivities()
                    Program.StartSql()
                    UI.Answer(Of Form_BDEWorkRegisterTabelle)(Sub(f)
                                                                  f.BindingNavigatorAddNewItem.PerformClick()
+                                                                 f.BindingNavigatorAddNewItem.PerformClick()
+                                                                 shown = f.DataGridViewX1.Rows.Count
                                                                  Program.EditCell(f.DataGridViewX1, 2, "ActivityText", "Entgraten")
                                                                  f.DataGridViewX1.ClearSelection()
                                                                  f.DataGridViewX1.Rows(0).Selected = True
@@ -52,10 +54,11 @@ Public Class WorkRegisterTests
                    Form1.MetroTileItem3.PerformClick()
                End Sub)
         Dim server = Sql.Query("SELECT ActivityIndex, ActivityText FROM BDEWorkRegister ORDER BY ActivityIndex")
-        Assert.Equal({2L, 3L, 9L}, server.Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
-        Assert.Equal({2L, 3L}, left)
+        Assert.Equal({2L, 3L, 4L, 9L}, server.Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
+        Assert.Equal({2L, 3L, 4L}, left)
         Assert.Equal("Entgraten", server.Rows(1)(1))
-        Assert.Equal(3, reread)
+        Assert.Equal(4, shown)
+        Assert.Equal(4, reread)
     End Sub
 
     <Fact>
