@@ -110,9 +110,11 @@ Namespace DevComponents.DotNetBar.Controls
 
         Private Sub SourceListChanged(sender As Object, e As ListChangedEventArgs)
             If e.ListChangedType <> ListChangedType.ItemAdded Then Return
-            For i = Rows.Count - 1 To If(AllowUserToAddRows, Rows.Count, _source.Count) Step -1
-                If Rows(i).DataBoundItem Is Nothing Then Rows.RemoveAt(i)
-            Next
+            If Not AllowUserToAddRows Then
+                For i = Rows.Count - 1 To _source.Count Step -1
+                    If Rows(i).DataBoundItem Is Nothing Then Rows.RemoveAt(i)
+                Next
+            End If
             If e.NewIndex >= Rows.Count OrElse ColumnCount = 0 Then Return
             Dim column = Columns.GetFirstColumn(DataGridViewElementStates.Visible)
             If column IsNot Nothing Then CurrentCell = Rows(e.NewIndex).Cells(column.Index)
