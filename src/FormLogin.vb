@@ -53,6 +53,8 @@ Public Class FormLogin
     Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
 
         GetSQLAnmeldung()
+        ' With nothing selected GetSQLAnmeldung only warned, so the dialog stays open.
+        If ListBox1.SelectedIndex < 0 Then Exit Sub
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

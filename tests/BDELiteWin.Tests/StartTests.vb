@@ -39,6 +39,9 @@ Public Class StartTests
                                          UI.AnswerMessage("Bitte Anmeldeformat auswählen!", DialogResult.OK, Sub(t) warned = t)
                                          l.ButtonX1.PerformClick()
                                          Assert.True(l.Visible)
+                                         UI.AnswerMessage("Bitte Anmeldeformat auswählen!", DialogResult.OK)
+                                         Program.DoubleClick(l.ListBox1)
+                                         Assert.True(l.Visible)
                                          l.ListBox1.SelectedIndex = 1
                                          Program.DoubleClick(l.ListBox1)
                                      End Sub)
