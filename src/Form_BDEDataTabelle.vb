@@ -214,6 +214,9 @@ Public Class Form_BDEDataTabelle
             End If
 
         Catch ex As Exception
+            ' A row the server did not take is removed again, so the grid shows only stored rows.
+            If drv IsNot Nothing Then drv.Delete()
+            MessageBox.Show(ex.Message, "**ERROR**", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

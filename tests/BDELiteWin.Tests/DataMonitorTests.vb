@@ -79,7 +79,7 @@ Public Class DataMonitorTests
 
     <Fact>
     Public Sub J7a_SqlRows_AddEditAndDeleteReachTheServer()
-        Dim added As Date, before As Date, left As Integer, overflow As New List(Of String), gridRows As Integer
+        Dim added As Date, before As Date, left As Integer, overflow As New List(Of String), gridRows As Integer, refused As Integer
         UI.Run(Sub()
                    Sql.Execute("DELETE FROM BDEData")
                    Sql.Execute("INSERT INTO BDEData (xDate, xType) VALUES (@p0, @p1)", #12/1/2026 8:00:00 AM#, "Gut")
@@ -96,13 +96,20 @@ Public Class DataMonitorTests
                                                          UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
                                                          f.BindingNavigatorDeleteItem1.PerformClick()
                                                          left = Form1.DataSet1.Tables("BDEData").Select().Length
+                                                         ' With the server gone, Add new says so and leaves no row behind.
+                                                         Dim reachable = Form1.SQLConnectionstringNeu
+                                                         Form1.SQLConnectionstringNeu = "Data Source=127.0.0.1,1;Connect Timeout=3"
+                                                         UI.AnswerMessage("**ERROR**", DialogResult.OK)
+                                                         f.BindingNavigatorAddNewItem1.PerformClick()
+                                                         Form1.SQLConnectionstringNeu = reachable
+                                                         refused = f.DataGridViewX1.Rows.Count + Form1.DataSet1.Tables("BDEData").Select().Length
                                                          overflow.AddRange(DirectCast(f.BindingNavigatorEx1, ToolStrip).Items.Cast(Of ToolStripItem).Where(Function(i) i.Placement <> ToolStripItemPlacement.Main).Select(Function(i) i.Text))
                                                          f.Close()
                                                      End Sub)
                    Form1.MetroTileItem10.PerformClick()
                End Sub)
         Assert.InRange(added, before, DateTime.Now)
-        Assert.Equal({2, 1}, {gridRows, left})
+        Assert.Equal({2, 1, 2}, {gridRows, left, refused})
         Assert.Empty(overflow)
         Dim server = Sql.Query("SELECT xDate, xType FROM BDEData")
         Assert.Equal(1, server.Rows.Count)
