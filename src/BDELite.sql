@@ -10,7 +10,7 @@ CREATE TABLE BDEData (
     xToDo nvarchar(255)
 );
 CREATE TABLE BDEJobList (
-    JobId bigint NOT NULL,
+    JobId bigint NOT NULL PRIMARY KEY,
     Typ nvarchar(50),
     Date1 datetime,
     OrderNo nvarchar(50),

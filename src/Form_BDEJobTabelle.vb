@@ -106,8 +106,8 @@ Public Class Form_BDEJobTabelle
     End Sub
 
     Private Sub Details_Start()
-        ' CurrentRow is Nothing when the grid is empty. That exception, and any raised by the
-        ' UPDATE, ends this method without a message.
+        ' CurrentRow is Nothing when the grid is empty. That exception ends this method without a
+        ' message; a failed UPDATE is shown.
         Try
             'Ausgewählte Zeile unterlegen
             DataGridViewX1.CurrentRow.Selected = True
@@ -140,6 +140,8 @@ Public Class Form_BDEJobTabelle
             Dim myadv As DataRowView = CType(BindingSourceJobList.Current, DataRowView)
             SQL_Update_DRV_ItemJoblist(myadv)
 
+        Catch ex As SqlException
+            MessageBox.Show(ex.Message, "**ERROR**", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
         End Try
     End Sub
@@ -217,34 +219,39 @@ Public Class Form_BDEJobTabelle
         ' InputBox returns an empty string on Cancel, so cancelling adds nothing.
         Dim txt As String = InputBox("Job ID:")
         Dim myId As Integer
+        Dim myDRV As DataRowView
         If Not String.IsNullOrEmpty(txt) Then
             Try
                 myId = Integer.Parse(txt)
                 ' AddNew appends a row to the bound table. EndEdit commits it so JobId and Typ are
                 ' in the DataTable before the INSERT.
-                Dim myDRV As DataRowView = CType(Me.BindingSourceJobList.AddNew(), DataRowView)
+                myDRV = CType(Me.BindingSourceJobList.AddNew(), DataRowView)
                 myDRV("JobId") = myId
                 myDRV("Typ") = "Produktionsauftrag"
                 myDRV.EndEdit()
 
                 'Wenn SQL-Server
                 If Form1.OpenMode = 1 Then
-                    Dim cn As New SqlConnection(Form1.SQLConnectionstringNeu)
-                    cn.Open()
-                    Dim da As New SqlDataAdapter
-                    ' The INSERT carries only JobId. It creates the server row so that the UPDATE
-                    ' run by Details_Start after the dialog has a row to match. That UPDATE then
-                    ' writes Typ and all other fields.
-                    Dim cmd As SqlCommand = New SqlCommand("INSERT INTO " & Form1.SQLTabelleJobList _
-                                                           & "(JobId)VALUES (@JobId)", cn)
-                    cmd.Parameters.AddWithValue("@JobId", myDRV("JobId"))
-                    cmd.ExecuteNonQuery()
+                    Using cn As New SqlConnection(Form1.SQLConnectionstringNeu)
+                        cn.Open()
+                        Dim da As New SqlDataAdapter
+                        ' The INSERT carries only JobId. It creates the server row so that the UPDATE
+                        ' run by Details_Start after the dialog has a row to match. That UPDATE then
+                        ' writes Typ and all other fields.
+                        Dim cmd As SqlCommand = New SqlCommand("INSERT INTO " & Form1.SQLTabelleJobList _
+                                                               & "(JobId)VALUES (@JobId)", cn)
+                        cmd.Parameters.AddWithValue("@JobId", myDRV("JobId"))
+                        cmd.ExecuteNonQuery()
+                    End Using
                 End If
 
                 Details_Start()
+            Catch ex As SqlException
+                ' The server refused the row, e.g. an existing Job ID, so it leaves the local table
+                ' again.
+                myDRV.Delete()
+                MessageBox.Show(ex.Message, "**ERROR**", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Catch ex As Exception
-                ' Any exception in this Try lands here. So this message also appears when the
-                ' INSERT fails, after the row is already in the local table.
                 MessageBox.Show("Job ID wird als numerischer Wert benötigt!!!")
             End Try
         End If

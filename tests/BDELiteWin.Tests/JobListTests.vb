@@ -25,7 +25,7 @@ Public Class JobListTests
 
     <Fact>
     Public Sub J10_SqlJobList_AddChecksTheIdEditsDeletesAndReadsAgain()
-        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer, left As New List(Of Long), shown As Integer
+        Dim afterDetails As DataRow = Nothing, afterEdit As DataRow = Nothing, reread As Integer, left As New List(Of Long), shown As Integer, refused As Integer
         UI.Run(Sub()
                    SeedJob()
                    Program.StartSql()
@@ -42,8 +42,22 @@ Public Class JobListTests
                                    Program.PrivateControl(Of ButtonItem)(f, "BindingNavigatorAddNewItem").PerformClick()
                                    afterDetails = ServerJob(6001)
                                    shown = f.DataGridViewX1.Rows.Count
+                                   ' An existing Job ID is refused by the server with its own message, and no row stays.
+                                   UI.AnswerInput("Job ID:", "6001")
+                                   UI.AnswerMessage("**ERROR**", DialogResult.OK)
+                                   Program.PrivateControl(Of ButtonItem)(f, "BindingNavigatorAddNewItem").PerformClick()
+                                   refused = f.DataGridViewX1.Rows.Count + Form1.DataSet1.Tables("BDEJobList").Select().Length
                                    Program.EditCell(f.DataGridViewX1, 1, "CustNo", "K-9")
                                    afterEdit = ServerJob(6001)
+                                   ' A details update that the server does not take is shown, not dropped.
+                                   Dim reachable = Form1.SQLConnectionstringNeu
+                                   UI.Answer(Of Form_BDEJobDetails)(Sub(d)
+                                                                        Form1.SQLConnectionstringNeu = "Data Source=127.0.0.1,1;Connect Timeout=3"
+                                                                        UI.AnswerMessage("**ERROR**", DialogResult.OK)
+                                                                        d.Close()
+                                                                    End Sub)
+                                   Program.PrivateControl(Of ButtonX)(f, "ButtonX_Details").PerformClick()
+                                   Form1.SQLConnectionstringNeu = reachable
                                    f.DataGridViewX1.ClearSelection()
                                    f.DataGridViewX1.Rows(0).Selected = True
                                    UI.AnswerMessage("Ausgewählte Datensätze dauerhaft entfernen?", DialogResult.Yes)
@@ -59,6 +73,7 @@ Public Class JobListTests
         Assert.Null(ServerJob(5001))
         Assert.Equal({6001L}, left)
         Assert.Equal(2, shown)
+        Assert.Equal(4, refused)
         Assert.Equal(2, reread)
     End Sub
 
