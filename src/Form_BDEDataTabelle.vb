@@ -14,6 +14,8 @@ Public Class Form_BDEDataTabelle
                 ToolStripStatusLabel1.Text = Form1.SQLConnectionstringNeu
             Case 2 'XML: Daten werden reingeladen und eigenständig weiter verarbeitet:
                 ButtonItem_ReadNew.Enabled = False
+                ' Closing saves to the path in the status label, so it names the data file here too.
+                ToolStripStatusLabel1.Text = Form1._mySoftwarePfad & "\" & Form1._FileBDEDatenDemo
             Case 0 'XML: Daten sind leer, default eintrag wird geladen:
                 ' OpenXMLDefaultFile returns the path it loaded. An empty result counts as
                 ' failure, and the form closes before anything is bound.

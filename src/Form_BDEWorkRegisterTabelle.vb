@@ -27,6 +27,8 @@ Public Class Form_BDEWorkRegisterTabelle
             Case 2  'Offline Mode 
 
                 ButtonItemData.Enabled = False
+                ' Closing saves to the path in the status label, so it names the data file here too.
+                ToolStripStatusLabel1.Text = Form1._mySoftwarePfad & "\" & Form1._FileWorkRegisterDemo
 
             Case 0  'Demo Modus
 
@@ -68,7 +70,7 @@ Public Class Form_BDEWorkRegisterTabelle
                 e.Cancel = True
                 Exit Sub
             ElseIf _Result = DialogResult.Yes Then
-                ' The status label holds the file path that the demo load returned.
+                ' The status label holds the data file's path, in demo mode the one the load returned.
                 SaveFile2XML(DS_Taetigkeiten, Form1.SQLTabelleAcitivityList, ToolStripStatusLabel1.Text, True)
             End If
 

@@ -31,6 +31,33 @@ Public Class WorkRegisterTests
     End Sub
 
     <Fact>
+    Public Sub J8_OpenedInXmlMode_TheRegisterAndTheMonitorSaveToTheirDataFiles()
+        Dim register As String = "", monitor As String = "", folder As String = "", started As Date
+        UI.Run(Sub()
+                   folder = Program.UseSampleCopies()
+                   Program.StartDemo()
+                   started = DateTime.Now.AddSeconds(-1)
+                   Form1.OpenMode = Form1.OpenXml
+                   UI.Answer(Of Form_BDEWorkRegisterTabelle)(Sub(f)
+                                                                 register = f.ToolStripStatusLabel1.Text
+                                                                 UI.AnswerMessage("Daten beim Beenden speichern?", DialogResult.Yes)
+                                                                 f.Close()
+                                                             End Sub)
+                   Form1.MetroTileItem3.PerformClick()
+                   Form1.OpenMode = Form1.OpenXml
+                   UI.Answer(Of Form_BDEDataTabelle)(Sub(f)
+                                                         monitor = f.ToolStripStatusLabel1.Text
+                                                         UI.AnswerMessage("Daten beim Beenden speichern?", DialogResult.No)
+                                                         f.Close()
+                                                     End Sub)
+                   Form1.MetroTileItem10.PerformClick()
+               End Sub)
+        Assert.Equal(folder & "\BDE_WorkRegisterSample.xml", register)
+        Assert.True(File.GetLastWriteTime(Path.Combine(folder, "BDE_WorkRegisterSample.xml")) >= started)
+        Assert.Equal(folder & "\BDE_DataSample.xml", monitor)
+    End Sub
+
+    <Fact>
     Public Sub J8_SqlRegister_AddEditDeleteAndReadAgain()
         Dim reread As Integer, left As New List(Of Long), shown As Integer
         UI.Run(Sub()
