@@ -93,6 +93,8 @@ Module Module1
                 MessageBox.Show(ex.Message, "Write Error! ", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
+        Finally
+            If strm IsNot Nothing Then strm.Close()
         End Try
     End Sub
     Public Function OpenXMLDefaultFile(ByVal myFile As String, ByVal myDS As DataSet, ByVal myTable As String) As String
@@ -102,9 +104,9 @@ Module Module1
             ' them.
             myDS.Tables(myTable).Clear()
             ' XMLStream öffnen und darin enthaltenen XMLString einlesen:
-            Dim stream As New System.IO.FileStream(myFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.None)
-            myDS.Tables(myTable).ReadXml(stream)
-            stream.Close()
+            Using stream As New System.IO.FileStream(myFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.None)
+                myDS.Tables(myTable).ReadXml(stream)
+            End Using
             Return (myFile)
         Else
             ' A missing default file falls back to asking the user; "" means nothing was loaded.
@@ -128,9 +130,9 @@ Module Module1
             If File.Exists(OpenFileDialog1.FileName) Then
                 myDS.Tables(myTable).Clear()
                 ' XMLStream öffnen und darin enthaltenen XMLString einlesen:
-                Dim stream As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.None)
-                myDS.Tables(myTable).ReadXml(stream)
-                stream.Close()
+                Using stream As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.None)
+                    myDS.Tables(myTable).ReadXml(stream)
+                End Using
                 Return (OpenFileDialog1.FileName)
             Else
                 Return ("")
