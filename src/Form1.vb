@@ -22,13 +22,6 @@ Public Class Form1
     Public Const OpenNoDatabase As Integer = 0
     Public Const OpenSql As Integer = 1
     Public Const OpenXml As Integer = 2
-    Public Enum enumOpenMode
-        CloseConnection = OpenNoDatabase
-        OpenOnLogin = OpenSql
-    End Enum
-    Public Enum ConMode
-        MSSQL = OpenSql
-    End Enum
 
     Public Shared DemoVersion As Boolean = True
     Public Shared _FileJobListINI As String = Application.UserAppDataPath & "\" & "bde_lite_joblist.ini"

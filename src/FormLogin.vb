@@ -70,7 +70,7 @@ Public Class FormLogin
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        Form1.OpenMode = Form1.enumOpenMode.OpenOnLogin
+        Form1.OpenMode = Form1.OpenSql
         ' The selected line is passed on exactly as written; no connection is attempted here.
         Form1.SQLConnectionstringNeu = CType(ListBox1.SelectedItem, String)
         Me.Cursor = Cursors.Default
@@ -133,7 +133,7 @@ Public Class FormLogin
     End Sub
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
-        Form1.OpenMode = Form1.enumOpenMode.CloseConnection
+        Form1.OpenMode = Form1.OpenNoDatabase
         ' SQLConnectionstringNeu is left as it was.
         Form1.ToolStripStatusLabel_Connection.Text = "Nothing"
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -9,14 +9,14 @@ Public Class Form_BDEDataTabelle
         Me.WindowState = Form1.WindowState
 
         Select Case Form1.OpenMode
-            Case 1 'SQL: Daten vollständig Lesen aus DB:
+            Case Form1.OpenSql 'SQL: Daten vollständig Lesen aus DB:
                 SQL_DatabaseReadComplete(Form1.DataSet1, Form1.SQLTabelleBDEData) 'nehme die DB selbst
                 ToolStripStatusLabel1.Text = Form1.SQLConnectionstringNeu
-            Case 2 'XML: Daten werden reingeladen und eigenständig weiter verarbeitet:
+            Case Form1.OpenXml 'XML: Daten werden reingeladen und eigenständig weiter verarbeitet:
                 ButtonItem_ReadNew.Enabled = False
                 ' Closing saves to the path in the status label, so it names the data file here too.
                 ToolStripStatusLabel1.Text = Form1._mySoftwarePfad & "\" & Form1._FileBDEDatenDemo
-            Case 0 'XML: Daten sind leer, default eintrag wird geladen:
+            Case Form1.OpenNoDatabase 'XML: Daten sind leer, default eintrag wird geladen:
                 ' OpenXMLDefaultFile returns the path it loaded. An empty result counts as
                 ' failure, and the form closes before anything is bound.
                 _SQLConnectionString = OpenXMLDefaultFile(Form1._mySoftwarePfad & "\" & Form1._FileBDEDatenDemo, Form1.DataSet1, Form1.SQLTabelleBDEData)
@@ -28,7 +28,7 @@ Public Class Form_BDEDataTabelle
                 ToolStripStatusLabel1.Text = _SQLConnectionString 'zeige xml path
                 ' From here on the form behaves as if XML data had been passed in: SQL writes are
                 ' skipped and closing asks whether to save.
-                Form1.OpenMode = 2 'set xml modus
+                Form1.OpenMode = Form1.OpenXml 'set xml modus
         End Select
 
         ' Binding has to follow the Select, because the table is only filled in mode 0 or 1 above.
@@ -69,7 +69,7 @@ Public Class Form_BDEDataTabelle
 
         ' Only XML mode asks, because in SQL mode every cell edit has already been written by
         ' DataGridViewX1_CellEndEdit.
-        If Form1.OpenMode = 2 Then 'XML Modus: Frage ob ich änderungen sichern soll:
+        If Form1.OpenMode = Form1.OpenXml Then 'XML Modus: Frage ob ich änderungen sichern soll:
             Dim result As DialogResult = MessageBox.Show("Daten beim Beenden speichern?", "Exit", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
             If result = Windows.Forms.DialogResult.Cancel Then
                 e.Cancel = True
@@ -79,7 +79,7 @@ Public Class Form_BDEDataTabelle
                 SaveFile2XML(Form1.DataSet1, Form1.SQLTabelleBDEData, ToolStripStatusLabel1.Text, True) 'Sichern nur mit sichtbaren Titeln
             End If
             ' Mode 0 makes the next opening load the default file again.
-            Form1.OpenMode = 0 'reset
+            Form1.OpenMode = Form1.OpenNoDatabase 'reset
         End If
     End Sub
 
@@ -146,7 +146,7 @@ Public Class Form_BDEDataTabelle
     Public Sub SQL_Update_DRV_BDEData(ByVal adv1 As DataRowView)
         ' Edits reach the database only in SQL mode. The row is found by its date value, so every
         ' row with that exact date is updated.
-        If Form1.OpenMode <> 1 Then Exit Sub
+        If Form1.OpenMode <> Form1.OpenSql Then Exit Sub
 
         'mySQL stuff:
         Using myconnection As New SqlConnection(Form1.SQLConnectionstringNeu)
@@ -175,7 +175,7 @@ Public Class Form_BDEDataTabelle
     ''' The timestamp is the key here: every row with exactly this date is deleted.
     ''' </summary>
     Public Sub SQL_Delete_ItemBDEData(ByVal myDatum As DateTime)
-        If Form1.OpenMode <> 1 Then Exit Sub 'xml modus
+        If Form1.OpenMode <> Form1.OpenSql Then Exit Sub 'xml modus
 
         'mySQL stuff:
         Using myconnection As New SqlConnection(Form1.SQLConnectionstringNeu)
@@ -202,7 +202,7 @@ Public Class Form_BDEDataTabelle
             ' inserted, and the other columns arrive through later cell edits.
             drv.EndEdit()
 
-            If Form1.OpenMode = 1 Then 'nur für mySQL
+            If Form1.OpenMode = Form1.OpenSql Then 'nur für mySQL
                 Dim myAdapter As SqlDataAdapter
                 Dim myCommand As SqlCommand
 

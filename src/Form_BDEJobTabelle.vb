@@ -8,14 +8,14 @@ Public Class Form_BDEJobTabelle
         Me.WindowState = Form1.WindowState
 
         Select Case Form1.OpenMode
-            Case 1
+            Case Form1.OpenSql
                 'Komplette Datenbank(Werte) lesen
                 SQL_DatabaseReadComplete(Form1.DataSet1, Form1.SQLTabelleJobList)
                 Me.ToolStripStatusLabel1.Text = Form1.SQLConnectionstringNeu
-            Case 2
+            Case Form1.OpenXml
                 ' Modes 0 and 2 disable the Data menu, whose only entry rereads from SQL Server.
                 ButtonItemData.Enabled = False
-            Case 0
+            Case Form1.OpenNoDatabase
                 Dim myFile As String = OpenXMLDefaultFile(Form1._mySoftwarePfad & "\" & Form1._FileJobListDemo,
                                              Form1.DataSet1,
                                              Form1.SQLTabelleJobList)
@@ -148,7 +148,7 @@ Public Class Form_BDEJobTabelle
 
     Private Sub SQL_Update_DRV_ItemJoblist(ByVal adv1 As DataRowView)
         ' Outside mode 1, edits stay only in the DataSet and nothing is written to the server.
-        If Not Form1.OpenMode = 1 Then Exit Sub
+        If Not Form1.OpenMode = Form1.OpenSql Then Exit Sub
         Using cn As New SqlConnection(Form1.SQLConnectionstringNeu)
             cn.Open()
             Dim da As New SqlDataAdapter
@@ -204,7 +204,7 @@ Public Class Form_BDEJobTabelle
     End Sub
 
     Private Sub SQL_Delete_ItemJobList(ByVal myId As Integer)
-        If Not Form1.OpenMode = 1 Then Exit Sub
+        If Not Form1.OpenMode = Form1.OpenSql Then Exit Sub
         Using cn As New SqlConnection(Form1.SQLConnectionstringNeu)
             cn.Open()
             Dim da As New SqlDataAdapter
@@ -231,7 +231,7 @@ Public Class Form_BDEJobTabelle
                 myDRV.EndEdit()
 
                 'Wenn SQL-Server
-                If Form1.OpenMode = 1 Then
+                If Form1.OpenMode = Form1.OpenSql Then
                     Using cn As New SqlConnection(Form1.SQLConnectionstringNeu)
                         cn.Open()
                         Dim da As New SqlDataAdapter

@@ -25,7 +25,7 @@ Public Class Form_BDEWorkRegisterDataInput
     End Sub
 
     Private Sub Form_BDEWorkRegisterDataInput_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        If Form1.OpenMode <> 1 Then
+        If Form1.OpenMode <> Form1.OpenSql Then
             MessageBox.Show("Im Demo Modus / ohne SQL Datenbank stehen die Tätigkeiten nicht zur Verfügung!", "Eingabe Tätigkeiten", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         SQL_DatabaseReadComplete(DS_WorkRegisterInput, Form1.SQLTabelleAcitivityList)
@@ -57,7 +57,7 @@ Public Class Form_BDEWorkRegisterDataInput
 
     Public Sub InsertSQLValue_WorkRegisterDataInputItem()
 
-        If Form1.OpenMode <> 1 Then Exit Sub
+        If Form1.OpenMode <> Form1.OpenSql Then Exit Sub
 
         Using DbConnection As New SqlClient.SqlConnection(Form1.SQLConnectionstringNeu)
             Dim DbCommand As SqlClient.SqlCommand

@@ -19,18 +19,18 @@ Public Class Form_BDEWorkRegisterTabelle
         DaC1.AutoIncrement = True
 
         Select Case Form1.OpenMode
-            Case 1  'SQL Server Verbindung
+            Case Form1.OpenSql  'SQL Server Verbindung
 
                 SQL_DatabaseReadComplete(DS_Taetigkeiten, Form1.SQLTabelleAcitivityList)
                 ToolStripStatusLabel1.Text = Form1.SQLConnectionstringNeu
 
-            Case 2  'Offline Mode 
+            Case Form1.OpenXml  'Offline Mode 
 
                 ButtonItemData.Enabled = False
                 ' Closing saves to the path in the status label, so it names the data file here too.
                 ToolStripStatusLabel1.Text = Form1._mySoftwarePfad & "\" & Form1._FileWorkRegisterDemo
 
-            Case 0  'Demo Modus
+            Case Form1.OpenNoDatabase  'Demo Modus
 
                 Dim _Text As String = OpenXMLDefaultFile(Form1._mySoftwarePfad & "\" & Form1._FileWorkRegisterDemo, DS_Taetigkeiten, Form1.SQLTabelleAcitivityList)
                 ' An empty return means the demo file was not loaded, so the form closes from
@@ -44,7 +44,7 @@ Public Class Form_BDEWorkRegisterTabelle
                 ToolStripStatusLabel1.Text = _Text
                 ' Switching to offline here makes closing the form offer to save the demo data,
                 ' and it keeps database writes off.
-                Form1.OpenMode = 2   'Offline Mode
+                Form1.OpenMode = Form1.OpenXml   'Offline Mode
 
         End Select
 
@@ -61,7 +61,7 @@ Public Class Form_BDEWorkRegisterTabelle
         If DataGridViewX1.CurrentCell IsNot Nothing AndAlso DataGridViewX1.CurrentCell.IsInEditMode Then DataGridViewX1.EndEdit()
         BindingSourceActivity.RemoveFilter()
 
-        If Form1.OpenMode = 2 Then 'Offline Modus
+        If Form1.OpenMode = Form1.OpenXml Then 'Offline Modus
 
             ' The default button is No, so Enter closes without saving.
             Dim _Result As DialogResult = MessageBox.Show("Daten beim Beenden speichern?", "Exit", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -75,7 +75,7 @@ Public Class Form_BDEWorkRegisterTabelle
             End If
 
             ' Reset so the next opening starts in demo mode.
-            Form1.OpenMode = 0
+            Form1.OpenMode = Form1.OpenNoDatabase
 
         End If
 
@@ -174,7 +174,7 @@ Public Class Form_BDEWorkRegisterTabelle
 
         ' Only the SQL mode writes through; in the other modes changes stay in the DataSet until
         ' it is saved to XML.
-        If Form1.OpenMode <> 1 Then Exit Sub
+        If Form1.OpenMode <> Form1.OpenSql Then Exit Sub
 
         Using conn As New SqlConnection(Form1.SQLConnectionstringNeu)
             conn.Open()
@@ -202,7 +202,7 @@ Public Class Form_BDEWorkRegisterTabelle
 
     Private Sub SQL_Delete_ItemActivity(ByVal myIdx As Integer)
 
-        If Form1.OpenMode <> 1 Then Exit Sub
+        If Form1.OpenMode <> Form1.OpenSql Then Exit Sub
 
         Using conn As New SqlConnection(Form1.SQLConnectionstringNeu)
             conn.Open()
@@ -226,7 +226,7 @@ Public Class Form_BDEWorkRegisterTabelle
         Dim adv1 As DataRowView = CType(BindingSourceActivity.AddNew, DataRowView)
         adv1.EndEdit()
 
-        If Form1.OpenMode = 1 Then 'SQL Server 
+        If Form1.OpenMode = Form1.OpenSql Then 'SQL Server 
             Using conn As New SqlConnection(Form1.SQLConnectionstringNeu)
                 conn.Open()
                 Dim sqlAdapterNeu As New SqlDataAdapter

@@ -165,9 +165,9 @@ Module Module1
     End Sub
 
     Public Function SQL_DatabaseReadComplete(ByVal myDS1 As DataSet, ByVal myTableName As String) As Boolean
-        If Form1.OpenMode = Form1.ConMode.MSSQL Then
+        If Form1.OpenMode = Form1.OpenSql Then
             ' The table is emptied before the query, so a failed fill leaves it empty rather than
-            ' holding the old rows. Outside MSSQL mode nothing is read and the function returns
+            ' holding the old rows. Outside SQL mode nothing is read and the function returns
             ' the Boolean default, False.
             myDS1.Tables(myTableName).Clear()
 
