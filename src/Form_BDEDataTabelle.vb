@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Public Class Form_BDEDataTabelle
 
-    Private Sub Form_Tabelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_BDEDataTabelle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim _SQLConnectionString As String
 
         'update status des Arbeits-Fensters:
@@ -62,7 +62,7 @@ Public Class Form_BDEDataTabelle
         Next
     End Sub
 
-    Private Sub Form_Tabelle_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form_BDEDataTabelle_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The filter is cleared before the save question, so it is gone even if the close is
         ' cancelled.
         BindingSourceBDEData.RemoveFilter() 'entferne gesetzte filter
@@ -110,7 +110,7 @@ Public Class Form_BDEDataTabelle
     ''' <summary>
     ''' This is only reachable in SQL mode, because Load disables it for XML data.
     ''' </summary>
-    Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem_ReadNew.Click
+    Private Sub ButtonItem_ReadNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem_ReadNew.Click
         SQL_DatabaseReadComplete(Form1.DataSet1, Form1.SQLTabelleBDEData) 'nehme die DB selbst
         Me.BindingSourceBDEData.MoveLast()
     End Sub
@@ -227,7 +227,7 @@ Public Class Form_BDEDataTabelle
     ''' Unlike the other filters, the date range replaces any existing filter instead of being added
     ''' with "and".
     ''' </summary>
-    Private Sub ButtonItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
+    Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
         Dim dateDialog As New From_Datum()
         Dim dr As DialogResult
         Dim myString1, myString2, myFilter As String

@@ -7,7 +7,7 @@ Public Class Form_BDEJobDetails
     ''' reads from it.
     ''' </summary>
     Public MainAdv As DataRowView, MyBindingSource As BindingSource
-    Private Sub Form_Details1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_BDEJobDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.WindowState = Form1.WindowState
 

@@ -4,7 +4,7 @@ Imports System.IO
 Public Class Form_BDEJobTabelle
 
 
-    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_BDEJobTabelle_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = Form1.WindowState
 
         Select Case Form1.OpenMode
@@ -61,19 +61,19 @@ Public Class Form_BDEJobTabelle
         End Try
     End Sub
 
-    Private Sub Form2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form_BDEJobTabelle_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' meine ini Datei Spaltenformatierung Breite Reihenfolge auswerten
         Try
             My.Settings.TableFont = Me.DataGridViewX1.DefaultCellStyle.Font
             My.Settings.FarbeColIdNr = Me.DataGridViewX1.Columns.Item("JobId").DefaultCellStyle.BackColor
 
-            Dim RLPEnumerator As IEnumerator
+            Dim myColumnEnumerator As IEnumerator
             Dim mySettings As New Specialized.StringCollection
             Dim myDGV As DataGridViewColumn
 
-            RLPEnumerator = Me.DataGridViewX1.Columns.GetEnumerator()
-            While RLPEnumerator.MoveNext = True
-                myDGV = DirectCast(RLPEnumerator.Current, DataGridViewColumn)
+            myColumnEnumerator = Me.DataGridViewX1.Columns.GetEnumerator()
+            While myColumnEnumerator.MoveNext = True
+                myDGV = DirectCast(myColumnEnumerator.Current, DataGridViewColumn)
                 ' The Load handler reads fields 0 to 2 of each entry. Hidden columns are saved as
                 ' well.
                 mySettings.Add(String.Concat(New String() {myDGV.DisplayIndex.ToString("D2"), _
@@ -388,9 +388,9 @@ Public Class Form_BDEJobTabelle
 
     Private Sub ButtonItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
         'Go to Arbeitsregister
-        Dim myForm2_Details As Form_BDEWorkRegisterTabelle = New Form_BDEWorkRegisterTabelle
-        myForm2_Details.Text = ButtonItem4.Text
-        myForm2_Details.ShowDialog()
+        Dim myWorkRegister As Form_BDEWorkRegisterTabelle = New Form_BDEWorkRegisterTabelle
+        myWorkRegister.Text = ButtonItem4.Text
+        myWorkRegister.ShowDialog()
     End Sub
 
     Private Sub DataGridViewX1_RowHeaderMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewX1.RowHeaderMouseDoubleClick
@@ -401,8 +401,8 @@ Public Class Form_BDEJobTabelle
     Private Sub DataGridViewX1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellEndEdit
         ' In mode 1, each finished cell edit sends the whole current row to the server at once.
         ' Current is taken to be the edited row.
-        Dim oneRow3Adv As DataRowView = CType(Me.BindingSourceJobList.Current, DataRowView)
-        SQL_Update_DRV_ItemJoblist(oneRow3Adv)
+        Dim oneRowAdv As DataRowView = CType(Me.BindingSourceJobList.Current, DataRowView)
+        SQL_Update_DRV_ItemJoblist(oneRowAdv)
     End Sub
 
     Private Sub ButtonItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem9.Click

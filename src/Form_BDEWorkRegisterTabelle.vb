@@ -4,7 +4,7 @@ Public Class Form_BDEWorkRegisterTabelle
     Dim DS_Taetigkeiten As New DataSet
     Dim DT_Taetigkeiten As DataTable = DS_Taetigkeiten.Tables.Add(Form1.SQLTabelleAcitivityList)
 
-    Private Sub Form_ToDo_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Form_BDEWorkRegisterTabelle_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         Me.WindowState = Form1.WindowState
 
