@@ -14,8 +14,8 @@ Public Class Form_BDEJobDetails
         ' Füllen des Main Form
 
 
-        Me.TextBoxX_Id.DataBindings.Add((New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "JobId")))
-        Me.ComboBoxEx_Typ.DataBindings.Add((New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Typ")))
+        Me.TextBoxX_Id.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "JobId"))
+        Me.ComboBoxEx_Typ.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Typ"))
 
         ' Formatting is on and the row updates on every text change. A DBNull date shows as empty,
         ' and dates use the same dd.MM.yyyy pattern that the calendar writes.
@@ -25,9 +25,9 @@ Public Class Form_BDEJobDetails
         Me.ComboBoxEx_ToDo.DataBindings.Add(New Binding("Text", Me.MyBindingSource, "ToDo"))
         Me.TextBoxX_ToDoText.DataBindings.Add(New Binding("Text", Me.MyBindingSource, "ToDoText"))
 
-        Me.TextBoxX_Val1.DataBindings.Add((New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Val1")))
-        Me.TextBoxX_Unit.DataBindings.Add((New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Unit1")))
-        Me.TextBoxX_Status.DataBindings.Add((New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Kennz1")))
+        Me.TextBoxX_Val1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Val1"))
+        Me.TextBoxX_Unit.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Unit1"))
+        Me.TextBoxX_Status.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "Kennz1"))
 
         Me.DateTimeInput_DatePlan.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "DatePlan"))
         Me.TextBoxX_PersNoPlan.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.MyBindingSource, "PersNoPlan"))
@@ -41,7 +41,7 @@ Public Class Form_BDEJobDetails
 
 
         'Füllen des ComboBoxes  Typ
-        Me.ComboBoxEx_Typ.Items.Add(("Produktionsauftrag"))
+        Me.ComboBoxEx_Typ.Items.Add("Produktionsauftrag")
 
         ' Füllen des ComboBoxes ToDo
         'hier werden die Aktiviäten ausgelesen um in die ComboBox zu kommen

@@ -365,10 +365,10 @@ Public Class Form_BDEJobTabelle
             ' TABELLEN ROW BEZOGEN
             For Each oneRowAdv In Me.BindingSourceJobList
                 'Hier STRING bilden für das CSV schreiben
-                For i As Integer = 0 To CType(oneRowAdv.Row.ItemArray.Length, Integer) - 1
+                For i As Integer = 0 To oneRowAdv.Row.ItemArray.Length - 1
                     'Wert in Spalte
                     'ParsevalueDRV(DataRowView, Feldname)
-                    myString = myString & ParseValueDRV(oneRowAdv, oneRowAdv.Row.Table.Columns(i).ColumnName) & CType(myTrenner, String)
+                    myString = myString & ParseValueDRV(oneRowAdv, oneRowAdv.Row.Table.Columns(i).ColumnName) & myTrenner
                 Next
                 'letzten Delemeter Trennzeichen entfernen
                 myString = myString.TrimEnd(myTrenner)
@@ -460,9 +460,6 @@ Public Class Form_BDEJobTabelle
         'Eigenschaft: gespeicherterWert
         'Eigenschaft: gespeicherterWert
 
-        'Dateipfad überprüfen / anlegen
-        Dim fileINI As String = myFile
-
         'File anlegen oder öffnen wenn bereits vorhanden...
         Dim swDatei As StreamWriter
         Dim myString As String
@@ -470,7 +467,7 @@ Public Class Form_BDEJobTabelle
         Try
             ' A StreamWriter opened with only a path overwrites the file, so each save rewrites
             ' both sections in full from the current grid.
-            swDatei = New StreamWriter(fileINI)
+            swDatei = New StreamWriter(myFile)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "**ERROR**", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -519,14 +516,9 @@ Public Class Form_BDEJobTabelle
         '------------------------------
         Dim value() As String
 
-        'Verzeichnis für INI-Datei festlegen
-        Dim inifile As String    'Form1._FileJobListINI
-
-        inifile = myFile
-
         ' Without the file, the headers and visibility the grid took from the table stay
         ' unchanged.
-        If Not File.Exists(inifile) Then Exit Sub   'RETURN
+        If Not File.Exists(myFile) Then Exit Sub   'RETURN
 
         'Daten laden
         'Jeder Eintrag ist wie folgend auf einer Zeile:
@@ -541,7 +533,7 @@ Public Class Form_BDEJobTabelle
         Dim swDatei As StreamReader
 
         Try
-            swDatei = New StreamReader(inifile)
+            swDatei = New StreamReader(myFile)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -584,7 +576,7 @@ Public Class Form_BDEJobTabelle
                             value = myValue.Split("=")
                             value(0) = value(0).Trim(" ")
                             value(1) = value(1).Trim(" ")
-                            DataGridViewX1.Columns.Item(value(0)).HeaderText = value(1).ToString
+                            DataGridViewX1.Columns.Item(value(0)).HeaderText = value(1)
 
                         Catch ex As Exception
                             MessageBox.Show("Case Spalte " & ex.Message, "ERROR in KonfigurationLaden Z617", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -164,7 +164,7 @@ Public Class Form_BDEWorkRegisterTabelle
         Dim drwform As DataRowView
         ' This assumes the current row of the binding source is the edited row; every finished
         ' edit sends an UPDATE, even if nothing changed.
-        drwform = (CType(BindingSourceActivity.Current, DataRowView))
+        drwform = CType(BindingSourceActivity.Current, DataRowView)
 
         SQL_Update_DRV_ItemActivityList(drwform)
 
