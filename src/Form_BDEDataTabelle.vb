@@ -31,7 +31,7 @@ Public Class Form_BDEDataTabelle
                 Form1.OpenMode = Form1.OpenXml 'set xml modus
         End Select
 
-        ' Binding has to follow the Select, because the table is only filled in mode 0 or 1 above.
+        ' Binding has to follow the Select, because the table is only filled in OpenNoDatabase or OpenSql above.
         BindingSourceBDEData.DataSource = Form1.DataSet1.Tables(Form1.SQLTabelleBDEData)
         BindingNavigatorEx1.BindingSource = BindingSourceBDEData 'bindingsource in BindingNavigator
         BindingSourceBDEData.MoveLast()
@@ -78,7 +78,7 @@ Public Class Form_BDEDataTabelle
                 ' The target path is read back from the status label, where Load put the XML path.
                 SaveFile2XML(Form1.DataSet1, Form1.SQLTabelleBDEData, ToolStripStatusLabel1.Text, True) 'Sichern nur mit sichtbaren Titeln
             End If
-            ' Mode 0 makes the next opening load the default file again.
+            ' OpenNoDatabase makes the next opening load the default file again.
             Form1.OpenMode = Form1.OpenNoDatabase 'reset
         End If
     End Sub

@@ -13,7 +13,7 @@ Public Class Form_BDEJobTabelle
                 SQL_DatabaseReadComplete(Form1.DataSet1, Form1.SQLTabelleJobList)
                 Me.ToolStripStatusLabel1.Text = Form1.SQLConnectionstringNeu
             Case Form1.OpenXml
-                ' Modes 0 and 2 disable the Data menu, whose only entry rereads from SQL Server.
+                ' OpenNoDatabase and OpenXml disable the Data menu, whose only entry rereads from SQL Server.
                 ButtonItemData.Enabled = False
             Case Form1.OpenNoDatabase
                 Dim myFile As String = OpenXMLDefaultFile(Form1._mySoftwarePfad & "\" & Form1._FileJobListDemo,
@@ -147,7 +147,7 @@ Public Class Form_BDEJobTabelle
     End Sub
 
     Private Sub SQL_Update_DRV_ItemJoblist(ByVal adv1 As DataRowView)
-        ' Outside mode 1, edits stay only in the DataSet and nothing is written to the server.
+        ' Outside OpenSql, edits stay only in the DataSet and nothing is written to the server.
         If Not Form1.OpenMode = Form1.OpenSql Then Exit Sub
         Using cn As New SqlConnection(Form1.SQLConnectionstringNeu)
             cn.Open()
@@ -277,7 +277,7 @@ Public Class Form_BDEJobTabelle
                   MessageBoxDefaultButton.Button2)
             If auswahl = Windows.Forms.DialogResult.Yes Then
                 Cursor = Cursors.WaitCursor
-                ' In modes other than 1, only the local rows are removed. In mode 1, each row is
+                ' Outside OpenSql, only the local rows are removed. In OpenSql, each row is
                 ' deleted on the server separately.
                 For Each datarow As DataGridViewRow In DataGridViewX1.SelectedRows
                     ' The ID is read before Remove, because removing the grid row also takes the
@@ -399,7 +399,7 @@ Public Class Form_BDEJobTabelle
     End Sub
 
     Private Sub DataGridViewX1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellEndEdit
-        ' In mode 1, each finished cell edit sends the whole current row to the server at once.
+        ' In OpenSql, each finished cell edit sends the whole current row to the server at once.
         ' Current is taken to be the edited row.
         Dim oneRowAdv As DataRowView = CType(Me.BindingSourceJobList.Current, DataRowView)
         SQL_Update_DRV_ItemJoblist(oneRowAdv)

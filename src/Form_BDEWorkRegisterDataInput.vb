@@ -49,7 +49,7 @@ Public Class Form_BDEWorkRegisterDataInput
 
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ' The insert runs before Close, so an exception from it skips Close and the dialog stays
-        ' open; outside OpenMode 1 nothing is saved and the dialog still closes.
+        ' open; outside OpenSql nothing is saved and the dialog still closes.
         InsertSQLValue_WorkRegisterDataInputItem()
         Close()
     End Sub
